@@ -49,7 +49,6 @@ Public Class frmGraph
             G.DrawLine(Pens.Black, EachW * (1 + i), EachH, EachW * (1 + i), Y)
             G.DrawString(i.ToString("00"), EachFont, Brushes.Red, EachW * (1 + i - 1) + (EachW - Size.Width * 2) / 2, EachH + (EachH - Size.Height) / 2)
         Next
-        G.DrawString("35", EachFont, Brushes.Red, EachW * 33 + (EachW - Size.Width * 2) / 2, EachH + (EachH - Size.Height) / 2)
 
         For i = 1 To 12
             G.DrawLine(Pens.Black, EachW * (36 + i), EachH, EachW * (36 + i), Y)

@@ -6,9 +6,6 @@ Public Class frmMain
     ''' </summary>
     Public BallData As New List(Of SuperLotto), DataChange As Boolean = False
 
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Object) As Long
-    Private Const LB_SETITEMHEIGHT As Integer = &H1A0
-
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' 关闭窗体时的一些处理
         If DataChange Then
@@ -31,9 +28,8 @@ Public Class frmMain
         ' 欢迎界面
         frmWelcome.ShowDialog()
 
-        ' This sets the item height of lstAnalysis to 16 pixels through the Win32 list box
-        ' message, replacing the designer's 12.
-        SendMessage(lstAnalysis.Handle.ToInt32(), LB_SETITEMHEIGHT, 0, 16L)
+        ' This sets the item height of lstAnalysis to 16 pixels, replacing the designer's 12.
+        lstAnalysis.ItemHeight = 16
     End Sub
 
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -58,7 +54,8 @@ Public Class frmMain
         End If
         If Not Registered Then
             ' If registration is not confirmed, cancelling the dialog ends the application.
-            If frmRegister.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then Application.Exit()
+            If frmRegister.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then Application.Exit() : Return
+            frmRegister.Dispose()
         End If
         ' ======
         ' 公告
