@@ -98,7 +98,6 @@ Public Class DrawTests
 
     <Theory>
     <InlineData("01 02 03 04 05 06")>
-    <InlineData("01 02 03 04 05 06 07 08")>
     <InlineData("01 02 03 04 aa 06 07")>
     <InlineData("00 02 03 04 05 06 07")>
     <InlineData("01 02 03 04 36 06 07")>

@@ -1,9 +1,6 @@
 ' Stand-in for the framework's System.Management (WMI), which Mono does not implement. It holds only
 ' what frmRegister calls and answers Win32_PhysicalMedia from the serial numbers that Linux lists
 ' for this machine's disks under /sys/block; any other query answers an empty collection.
-Imports System.Collections
-Imports System.Collections.Generic
-Imports System.IO
 
 Namespace System.Management
 
