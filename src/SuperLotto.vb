@@ -26,7 +26,7 @@ Public Class SuperLotto
         End If
 
         For i As Integer = 0 To 6
-            If Not IsNumeric(numbers(i)) Then
+            If Not Integer.TryParse(numbers(i), num) Then
                 If showMsg Then MsgBox("开奖数据必须全部为数字！", MsgBoxStyle.Information)
                 Return Nothing
             End If

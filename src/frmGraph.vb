@@ -101,6 +101,8 @@ Public Class frmGraph
         Next
 #End Region
 
+        G.Dispose()
+        EachFont.Dispose()
         Return Bmp
     End Function
 
@@ -113,8 +115,9 @@ Public Class frmGraph
             Dlg.Filter = "位图文件(*.bmp)|*.bmp"
             Dlg.FilterIndex = 0
             If Dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                PictureBox1.Image.Save(Dlg.FileName)
+                PictureBox1.Image.Save(Dlg.FileName, Imaging.ImageFormat.Bmp)
             End If
+            Dlg.Dispose()
         End If
     End Sub
 End Class

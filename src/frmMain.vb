@@ -143,8 +143,6 @@ Public Class frmMain
                     ' Sub-items 1 to 7 hold the seven numbers in two digits, so 2 becomes "02".
                     focusedItem.SubItems(i).Text = newGame.Nums(i - 1).ToString("00")
                 Next
-                ' 再加入分析数据
-                focusedItem.SubItems.AddRange(newGame.ToLvItem)
                 DataChange = True
             End If
         Else
@@ -193,14 +191,14 @@ Public Class frmMain
         Dim ltempItem As ListViewItem = lsvData.FocusedItem
         If Not ltempItem Is Nothing Then
             ' A row detached from the list has Index -1. Focus then moves to the row whose number
-            ' matches its text, or to the last row. For example, row "5" with four rows left
-            ' focuses row 4.
+            ' matches its text, or to the last row while one is left. For example, row "5" with four
+            ' rows left focuses row 4.
             If ltempItem.Index >= 0 Then
                 TextBox1.Text = BallData(ltempItem.Index).ToText
             Else
                 If Convert.ToInt32(ltempItem.Text) <= lsvData.Items.Count Then
                     lsvData.Items(Convert.ToInt32(ltempItem.Text) - 1).Focused = True
-                Else
+                ElseIf lsvData.Items.Count > 0 Then
                     lsvData.Items(lsvData.Items.Count - 1).Focused = True
                 End If
 

@@ -48,6 +48,7 @@ Public Class DrawTests
         Press(form.btnEdit)
         Assert.Equal("09 08 07 06 05 02 01", form.BallData(0).ToText)
         Assert.Equal("02", form.lsvData.Items(0).SubItems(6).Text)
+        Assert.Equal(8, form.lsvData.Items(0).SubItems.Count)
         Assert.Equal("10 11 12 13 14 03 04", form.BallData(1).ToText)
     End Sub
 
@@ -103,6 +104,7 @@ Public Class DrawTests
     <InlineData("01 02 03 04 36 06 07")>
     <InlineData("01 02 03 04 05 00 07")>
     <InlineData("01 02 03 04 05 06 13")>
+    <InlineData("01 02 03 04 05 1.5 07")>
     Public Sub GetFromTxtRefusesBadDraws(ByVal text As String)
         Assert.Null(SuperLotto.GetFromTxt(text))
     End Sub
