@@ -30,7 +30,6 @@ Public Class SuperLotto
                 If showMsg Then MsgBox("开奖数据必须全部为数字！", MsgBoxStyle.Information)
                 Return Nothing
             End If
-            num = Convert.ToInt32(numbers(i))
             If i <= 4 Then
                 If num < 1 Or num > 35 Then
                     If showMsg Then MsgBox("前区号码必须为1-35！", MsgBoxStyle.Information)
