@@ -9,9 +9,7 @@ Public Class frmMain
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' 关闭窗体时的一些处理
         If DataChange Then
-            Const Answer As MsgBoxStyle = MsgBoxStyle.YesNoCancel
-
-            Select Case MsgBox("检测到开奖数据发生变化，是否保存数据？", Answer)
+            Select Case MsgBox("检测到开奖数据发生变化，是否保存数据？", MsgBoxStyle.YesNoCancel)
                 Case vbYes
                     ' Choosing Yes saves before the form closes; only Cancel keeps it open.
                     btnSave_Click(sender, e)
