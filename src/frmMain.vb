@@ -186,16 +186,16 @@ Public Class frmMain
         ' **********
         ' 修改TextBox中的内容以匹配选中行数
         ' **********
-        Dim ltempItem As ListViewItem = lsvData.FocusedItem
-        If Not ltempItem Is Nothing Then
+        Dim focusedItem As ListViewItem = lsvData.FocusedItem
+        If Not focusedItem Is Nothing Then
             ' A row detached from the list has Index -1. Focus then moves to the row whose number
             ' matches its text, or to the last row while one is left. For example, row "5" with four
             ' rows left focuses row 4.
-            If ltempItem.Index >= 0 Then
-                TextBox1.Text = BallData(ltempItem.Index).ToText
+            If focusedItem.Index >= 0 Then
+                TextBox1.Text = BallData(focusedItem.Index).ToText
             Else
-                If Convert.ToInt32(ltempItem.Text) <= lsvData.Items.Count Then
-                    lsvData.Items(Convert.ToInt32(ltempItem.Text) - 1).Focused = True
+                If Convert.ToInt32(focusedItem.Text) <= lsvData.Items.Count Then
+                    lsvData.Items(Convert.ToInt32(focusedItem.Text) - 1).Focused = True
                 ElseIf lsvData.Items.Count > 0 Then
                     lsvData.Items(lsvData.Items.Count - 1).Focused = True
                 End If
@@ -235,19 +235,19 @@ Public Class frmMain
             lstAnalysis.Items.Add(tempString)
         Next
         For i As Integer = 1 To 12
-            Dim tempstring As String = "后区" & i.ToString("00") & ":"
+            Dim tempString As String = "后区" & i.ToString("00") & ":"
             Dim skip As Integer = 0, j As Integer
             For j = 0 To BallData.Count - 1
                 If BallData(j).ContainBBall(i) Then
-                    tempstring &= "X"
+                    tempString &= "X"
                     skip = 0
                 Else
                     skip += 1
-                    tempstring &= skip.ToString
+                    tempString &= skip.ToString
                 End If
-                tempstring &= " "
+                tempString &= " "
             Next
-            lstAnalysis.Items.Add(tempstring)
+            lstAnalysis.Items.Add(tempString)
         Next
     End Sub
 
